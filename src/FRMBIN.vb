@@ -1,10 +1,11 @@
 Public Class FRMBIN
 
     Private Sub CMDCOMPILAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMDCOMPILAR.Click
-        ' Process.Start returns once the tool starts, without waiting for it to exit; if
-        ' compilar.exe is not found it throws before the status line changes.
-        System.Diagnostics.Process.Start("compilar.exe")
-        LBLSTATUS.Text = "Processo de compilação completado."
+        ' Waits for compilar.exe to exit and reports by its exit code; if compilar.exe is not
+        ' found, Process.Start throws before the status line changes.
+        Dim compilador = System.Diagnostics.Process.Start("compilar.exe")
+        compilador.WaitForExit()
+        LBLSTATUS.Text = If(compilador.ExitCode = 0, "Processo de compilação completado.", "Falha no processo de compilação.")
     End Sub
 
     Private Sub CMDCOMPILAR_MouseMove(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMDCOMPILAR.MouseMove
@@ -18,8 +19,9 @@ Public Class FRMBIN
     End Sub
 
     Private Sub CMDLIMPAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMDLIMPAR.Click
-        System.Diagnostics.Process.Start("limpar.exe")
-        LBLSTATUS.Text = "Processo de limpeza realizado."
+        Dim limpador = System.Diagnostics.Process.Start("limpar.exe")
+        limpador.WaitForExit()
+        LBLSTATUS.Text = If(limpador.ExitCode = 0, "Processo de limpeza realizado.", "Falha no processo de limpeza.")
     End Sub
 
     Private Sub CMDLIMPAR_MouseMove(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMDLIMPAR.MouseMove

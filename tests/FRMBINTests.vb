@@ -22,14 +22,6 @@ Public Class FRMBINTests
         GetType(Control).GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(botao, {e})
     End Sub
 
-    ' The stand-ins run on their own: wait for them, 30 seconds at most.
-    Private Shared Sub Esperar(condicao As Func(Of Boolean))
-        Dim limite = Date.Now.AddSeconds(30)
-        While Not condicao() AndAlso Date.Now < limite
-            Threading.Thread.Sleep(100)
-        End While
-    End Sub
-
     <Fact>
     Sub StartMakesFRMBINTheMainForm()
         Using form = New Aplicacao().CriarFormPrincipal()
@@ -52,24 +44,26 @@ Public Class FRMBINTests
     End Sub
 
     <Fact>
-    Sub CompilarReportsCompletionAndToolWritesObject()
+    Sub CompilarReportsToolResultAfterItExits()
         Using form = AbrirForm(AppContext.BaseDirectory)
             File.Delete("bin.obj")
+            Directory.CreateDirectory("bin.obj")
+            form.CMDCOMPILAR.PerformClick()
+            Directory.Delete("bin.obj")
+            Assert.Equal("Falha no processo de compilação.", form.LBLSTATUS.Text)
             form.CMDCOMPILAR.PerformClick()
             Assert.Equal("Processo de compilação completado.", form.LBLSTATUS.Text)
-            Esperar(Function() File.Exists("bin.obj"))
             Assert.True(File.Exists("bin.obj"))
         End Using
     End Sub
 
     <Fact>
-    Sub LimparReportsCleaningAndToolDeletesObjects()
+    Sub LimparReportsCleaningAfterToolDeletesObjects()
         Using form = AbrirForm(AppContext.BaseDirectory)
             File.WriteAllText("a.obj", "")
             File.WriteAllText("b.obj", "")
             form.CMDLIMPAR.PerformClick()
             Assert.Equal("Processo de limpeza realizado.", form.LBLSTATUS.Text)
-            Esperar(Function() Directory.GetFiles(".", "*.obj").Length = 0)
             Assert.Empty(Directory.GetFiles(".", "*.obj"))
         End Using
     End Sub
