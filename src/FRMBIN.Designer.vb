@@ -26,7 +26,7 @@ Partial Class FRMBIN
         Me.CMDLIMPAR = New System.Windows.Forms.Button()
         Me.LBLSTA = New System.Windows.Forms.Label()
         Me.LBLSTATUS = New System.Windows.Forms.Label()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.LBLCOPYRIGHT = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
         'CMDCOMPILAR
@@ -64,22 +64,22 @@ Partial Class FRMBIN
         Me.LBLSTATUS.Size = New System.Drawing.Size(260, 43)
         Me.LBLSTATUS.TabIndex = 3
         '
-        'Label1
+        'LBLCOPYRIGHT
         '
-        Me.Label1.Font = New System.Drawing.Font("Segoe Print", 11.25!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(0, 222)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(451, 55)
-        Me.Label1.TabIndex = 4
-        Me.Label1.Text = "Copyright (C) 2013 Paulo Exemplo"
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LBLCOPYRIGHT.Font = New System.Drawing.Font("Segoe Print", 11.25!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LBLCOPYRIGHT.Location = New System.Drawing.Point(0, 222)
+        Me.LBLCOPYRIGHT.Name = "LBLCOPYRIGHT"
+        Me.LBLCOPYRIGHT.Size = New System.Drawing.Size(451, 55)
+        Me.LBLCOPYRIGHT.TabIndex = 4
+        Me.LBLCOPYRIGHT.Text = "Copyright (C) 2013 Paulo Exemplo"
+        Me.LBLCOPYRIGHT.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'FRMBIN
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(447, 261)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.LBLCOPYRIGHT)
         Me.Controls.Add(Me.LBLSTATUS)
         Me.Controls.Add(Me.LBLSTA)
         Me.Controls.Add(Me.CMDLIMPAR)
@@ -93,6 +93,6 @@ Partial Class FRMBIN
     Friend WithEvents CMDLIMPAR As System.Windows.Forms.Button
     Friend WithEvents LBLSTA As System.Windows.Forms.Label
     Friend WithEvents LBLSTATUS As System.Windows.Forms.Label
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LBLCOPYRIGHT As System.Windows.Forms.Label
 
 End Class
